@@ -74,7 +74,6 @@ Partial Class frmStocksCompany
         Me.OleDbUpdateCommand1.CommandText = "UPDATE COMPANY SET COMPANYADDRESS = ?, COMPANYCODE = ?, COMPANYEMAIL = ?, COMPAN" & _
             "YFAX = ?, COMPANYLOGO = ?, COMPANYNAME = ?, COMPANYPHONE = ? WHERE (COMPANYCODE " & _
             "= ?)"
-        Me.OleDbUpdateCommand1.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("COMPANYADDRESS", System.Data.OleDb.OleDbType.VarWChar, 255, "COMPANYADDRESS"), New System.Data.OleDb.OleDbParameter("COMPANYCODE", System.Data.OleDb.OleDbType.[Double], 0, "COMPANYCODE"), New System.Data.OleDb.OleDbParameter("COMPANYEMAIL", System.Data.OleDb.OleDbType.VarWChar, 255, "COMPANYEMAIL"), New System.Data.OleDb.OleDbParameter("COMPANYFAX", System.Data.OleDb.OleDbType.VarWChar, 255, "COMPANYFAX"), New System.Data.OleDb.OleDbParameter("COMPANYLOGO", System.Data.OleDb.OleDbType.VarBinary, 0, "COMPANYLOGO"), New System.Data.OleDb.OleDbParameter("COMPANYNAME", System.Data.OleDb.OleDbType.VarWChar, 255, "COMPANYNAME"), New System.Data.OleDb.OleDbParameter("COMPANYPHONE", System.Data.OleDb.OleDbType.VarWChar, 255, "COMPANYPHONE"), New System.Data.OleDb.OleDbParameter("Original_COMPANYCODE", System.Data.OleDb.OleDbType.[Double], 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "COMPANYCODE", System.Data.DataRowVersion.Original, Nothing)})
         '
         'OleDbSelectCommand1
         '
@@ -85,12 +84,10 @@ Partial Class frmStocksCompany
         '
         Me.OleDbInsertCommand1.CommandText = "INSERT INTO COMPANY(COMPANYADDRESS, COMPANYCODE, COMPANYEMAIL, COMPANYFAX, COMPA" & _
             "NYLOGO, COMPANYNAME, COMPANYPHONE) VALUES (?, ?, ?, ?, ?, ?, ?)"
-        Me.OleDbInsertCommand1.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("COMPANYADDRESS", System.Data.OleDb.OleDbType.VarWChar, 255, "COMPANYADDRESS"), New System.Data.OleDb.OleDbParameter("COMPANYCODE", System.Data.OleDb.OleDbType.[Double], 0, "COMPANYCODE"), New System.Data.OleDb.OleDbParameter("COMPANYEMAIL", System.Data.OleDb.OleDbType.VarWChar, 255, "COMPANYEMAIL"), New System.Data.OleDb.OleDbParameter("COMPANYFAX", System.Data.OleDb.OleDbType.VarWChar, 255, "COMPANYFAX"), New System.Data.OleDb.OleDbParameter("COMPANYLOGO", System.Data.OleDb.OleDbType.VarBinary, 0, "COMPANYLOGO"), New System.Data.OleDb.OleDbParameter("COMPANYNAME", System.Data.OleDb.OleDbType.VarWChar, 255, "COMPANYNAME"), New System.Data.OleDb.OleDbParameter("COMPANYPHONE", System.Data.OleDb.OleDbType.VarWChar, 255, "COMPANYPHONE")})
         '
         'OleDbDeleteCommand1
         '
         Me.OleDbDeleteCommand1.CommandText = "DELETE FROM COMPANY WHERE (COMPANYCODE = ?)"
-        Me.OleDbDeleteCommand1.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("Original_COMPANYCODE", System.Data.OleDb.OleDbType.[Double], 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "COMPANYCODE", System.Data.DataRowVersion.Original, Nothing)})
         '
         'Label5
         '

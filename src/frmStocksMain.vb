@@ -72,7 +72,7 @@ Public Class frmStocksMain
 
         End If
 
-        With InputLanguage
+        With InputLanguage.CurrentInputLanguage
 
             If STRLANGUAGE = "ARABIC" Then
                 ' Index 1 is taken as Arabic and 0 as English. If only one layout is installed,
