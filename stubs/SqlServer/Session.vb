@@ -231,7 +231,7 @@ Public Class Session
     Private Shared Function Open(name As String) As SqliteConnection
         Dim file = DatabaseFile(name)
         If file Is Nothing Then Throw New SqlFailure(911, "Database '" & name & "' does not exist. Make sure that the name is entered correctly.")
-        Dim con As New SqliteConnection("Data Source=" & file & If(file = MasterFile, "", ";Mode=ReadWrite"))
+        Dim con As New SqliteConnection("Data Source=" & file & If(file = MasterFile, "", ";Mode=ReadWrite;Pooling=False"))
         con.Open()
         Return con
     End Function
