@@ -71,14 +71,12 @@ Public Class MainTests
         Assert.Equal(InputLanguage.InstalledInputLanguages(Math.Min(1, InputLanguage.InstalledInputLanguages.Count - 1)).Culture, InputLanguage.CurrentInputLanguage.Culture)
     End Sub
 
-    ''' <summary>The one backup file in BACKUPAQSA, with the COMPANY rows it holds.</summary>
+    ''' <summary>The COMPANY rows of the one backup file in BACKUPAQSA, attached as a database.</summary>
     Private Function BackedUpCompanies() As DataTable
-        Dim file = Assert.Single(Directory.GetFiles(Backups))
+        Dim name = "BACKUP" & Guid.NewGuid().ToString("N")
+        ATTACHDATABASENAME(name, Assert.Single(Directory.GetFiles(Backups)), "")
         Dim table As New DataTable
-        Using copy As New Microsoft.Data.Sqlite.SqliteConnection("Data Source=" & file)
-            copy.Open()
-            table.Load(New Microsoft.Data.Sqlite.SqliteCommand("SELECT CMP2 FROM COMPANY", copy).ExecuteReader())
-        End Using
+        Call New SqlClient.SqlDataAdapter("SELECT CMP2 FROM COMPANY", constring1.Replace("STOCKSDB", name)).Fill(table)
         Return table
     End Function
 

@@ -7,10 +7,12 @@ Public Class MovementsTests
         Run("INSERT INTO STOCKSITEMS VALUES (1, 'ادوات', 'قلم', 'علبة', 0, 5, 10)")
     End Sub
 
-    ''' <summary>Movements of the pen: serial, order type, received, issued; balances left at 0.</summary>
+    ''' <summary>Movements of the pen: serial, order type, received, issued, with their balances.</summary>
     Private Shared Sub Moves(ParamArray moves As Object()())
+        Dim balance = 0
         For Each move In moves
-            Run("INSERT INTO STOCKS (STK1, STK2, STK3, STK5, STK7, STK10, STK11, STK12, STK13) VALUES (@p0, 'الرئيسي', @p1, @p2, 'قلم', 0, @p3, @p4, 0)", move(0), "اذن " & move(0), move(1), move(2), move(3))
+            Run("INSERT INTO STOCKS (STK1, STK2, STK3, STK5, STK7, STK10, STK11, STK12, STK13) VALUES (@p0, 'الرئيسي', @p1, @p2, 'قلم', @p3, @p4, @p5, @p6)", move(0), "اذن " & move(0), move(1), balance, move(2), move(3), balance + move(2) - move(3))
+            balance += move(2) - move(3)
         Next
     End Sub
 
@@ -78,7 +80,7 @@ Public Class MovementsTests
         window.TEXT8.Text = "4"
         window.EditButton.PerformClick()
         Dim row = Query("SELECT * FROM STOCKS WHERE STK1 = 2").Rows(0)
-        Assert.Equal({"فاتورة 7", "4", "-4"}, {row("STK6"), row("STK12").ToString, row("STK13").ToString})
+        Assert.Equal({"فاتورة 7", "4", "6"}, {row("STK6"), row("STK12").ToString, row("STK13").ToString})
         Assert.Equal("2 من 2", window.RecordLabel.Text)
     End Sub
 
@@ -107,8 +109,11 @@ Public Class MovementsTests
 
     <Fact>
     Public Sub J32_BalancesRecomputesEveryMovementInSerialOrder()
-        Moves({1, "استلام", 20, 0}, {2, "صرف", 0, 3}, {3, "استلام", 5, 0})
+        Moves({1, "استلام", 10, 0}, {2, "صرف", 0, 3}, {3, "استلام", 5, 0})
         Dim window = Show(Of frmStocks2)()
+        window.TEXT7.Text = "20"
+        window.EditButton.PerformClick()
+        Assert.Equal("0/20 10/7 7/12", Balances())
         window.BalanceButton.PerformClick()
         Assert.Equal("0/20 20/17 17/22", Balances())
         Assert.Equal(22.0, Query("SELECT SKITM7 FROM STOCKSITEMS").Rows(0)(0))
