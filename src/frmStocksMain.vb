@@ -188,7 +188,7 @@ Public Class frmStocksMain
 
         ' The BACKUP path is resolved by the SQL Server service, so the folder created below must
         ' exist at that same path for the server. WITH INIT overwrites any file of the same name.
-        MYCOMSQL.CommandText = "backup database RALLANIA to disk=@PATHFILE with init"
+        MYCOMSQL.CommandText = "backup database STOCKSDB to disk=@PATHFILE with init"
 
         Dim MYTIMENOW As String
         ' This gives day-month-year-hour(12h)-minute-AM/PM. Two backups in the same minute get one
@@ -209,10 +209,8 @@ Public Class frmStocksMain
     Private Sub MENU1007_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MENU1007.Click
         On Error Resume Next
         Dim result As Integer = MessageBox.Show("سيتم انشاء نسخه احتياطية من قاعدة البيانات الحالية" + vbCrLf + vbCrLf + "و مسح جميع بيانات الجداول الموجودة بالقاعده موافق؟", "ملف جديد", MessageBoxButtons.YesNo, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button2, MessageBoxOptions.RtlReading)
-        ' The backup runs before the answer is checked, so it is taken whether the user answers
-        ' Yes or No.
-        MENU1006_Click(sender, e)
         If result = System.Windows.Forms.DialogResult.Yes Then
+            MENU1006_Click(sender, e)
             Me.Cursor = Cursors.WaitCursor
             NEWFILE("STOCKS")
             NEWFILE("STOCKSITEMS")
