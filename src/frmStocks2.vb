@@ -406,6 +406,8 @@ Public Class frmStocks2
         GG = BS.Position
         TEXT13.Text = RSSmodule.USERNAME
         TEXT14.Text = Format(Now.Date, "dd-MM-yyyy")
+        UPDATERECORD()
+        frmStocks2_Load(sender, e)
         LastButton_Click(sender, e)
         BS.Position = GG
         RecordCount()
@@ -414,8 +416,7 @@ Public Class frmStocks2
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
         Dim P As Integer
-        ' Each row is visited so its previous balance, and with it TEXT9, is recomputed on screen.
-        ' Nothing in this loop writes those values to the database.
+        ' Each row is visited so its previous balance, and with it TEXT9, is recomputed and saved.
         For P = 0 To BS.Count - 1
             BS.Position = P
             RecordCount()
@@ -426,6 +427,7 @@ Public Class frmStocks2
             ProgressBar1.Value = P 'increment bar each time through the loop
             If SqlConnection1.State = ConnectionState.Open Then SqlConnection1.Close()
             Call SEARCHBALANCEITEMS()
+            UPDATERECORD()
             LastButton_Click(sender, e)
         Next
         FirstButton_Click(sender, e)
