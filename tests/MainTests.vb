@@ -168,4 +168,24 @@ Public Class MainTests
         Dim titles = {"بيانات المنشأة", "صلاحيات المستخدمين", "الاصناف", "حركة المخازن", "ارصدة الاصناف"}
         Assert.Equal(titles.Concat(titles), Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot main).Select(Function(f) f.Text))
     End Sub
+
+    <Fact>
+    Public Sub J15_ClosingTheMainWindowEndsTheProgram()
+        Dim program = Process.Start(New ProcessStartInfo("mono", "Stocks.Tests.exe") With {.WorkingDirectory = ProgramFolder, .UseShellExecute = False})
+        Assert.True(program.WaitForExit(30000))
+        Assert.Equal(0, program.ExitCode)
+    End Sub
 End Class
+
+''' <summary>
+''' The test assembly run as a program (mono Stocks.Tests.exe): opens the main window and closes it
+''' as a user would, and ends with 1 unless closing it ended the program.
+''' </summary>
+Module ClosingMainWindow
+    Sub Main()
+        Dim main As New frmStocksMain
+        main.Show()
+        main.Close()
+        Environment.Exit(1)
+    End Sub
+End Module
