@@ -19,11 +19,7 @@ Partial Class frmStocksCompany
     Friend WithEvents SaveButton As PinkieControls.ButtonXP
     Friend WithEvents EditButton As PinkieControls.ButtonXP
     Friend WithEvents PhotoEditButton As PinkieControls.ButtonXP
-    Friend WithEvents OleDbUpdateCommand1 As System.Data.OleDb.OleDbCommand
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents OleDbSelectCommand1 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbInsertCommand1 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbDeleteCommand1 As System.Data.OleDb.OleDbCommand
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents Label9 As System.Windows.Forms.Label
@@ -43,11 +39,7 @@ Partial Class frmStocksCompany
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmStocksCompany))
-        Me.OleDbUpdateCommand1 = New System.Data.OleDb.OleDbCommand
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog
-        Me.OleDbSelectCommand1 = New System.Data.OleDb.OleDbCommand
-        Me.OleDbInsertCommand1 = New System.Data.OleDb.OleDbCommand
-        Me.OleDbDeleteCommand1 = New System.Data.OleDb.OleDbCommand
         Me.Label5 = New System.Windows.Forms.Label
         Me.TEXT1 = New System.Windows.Forms.TextBox
         Me.TEXT6 = New System.Windows.Forms.TextBox
@@ -68,26 +60,6 @@ Partial Class frmStocksCompany
         Me.PhotoEditButton = New PinkieControls.ButtonXP
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
-        '
-        'OleDbUpdateCommand1
-        '
-        Me.OleDbUpdateCommand1.CommandText = "UPDATE COMPANY SET COMPANYADDRESS = ?, COMPANYCODE = ?, COMPANYEMAIL = ?, COMPAN" & _
-            "YFAX = ?, COMPANYLOGO = ?, COMPANYNAME = ?, COMPANYPHONE = ? WHERE (COMPANYCODE " & _
-            "= ?)"
-        '
-        'OleDbSelectCommand1
-        '
-        Me.OleDbSelectCommand1.CommandText = "SELECT COMPANYADDRESS, COMPANYCODE, COMPANYEMAIL, COMPANYFAX, COMPANYLOGO, COMPA" & _
-            "NYNAME, COMPANYPHONE FROM COMPANY"
-        '
-        'OleDbInsertCommand1
-        '
-        Me.OleDbInsertCommand1.CommandText = "INSERT INTO COMPANY(COMPANYADDRESS, COMPANYCODE, COMPANYEMAIL, COMPANYFAX, COMPA" & _
-            "NYLOGO, COMPANYNAME, COMPANYPHONE) VALUES (?, ?, ?, ?, ?, ?, ?)"
-        '
-        'OleDbDeleteCommand1
-        '
-        Me.OleDbDeleteCommand1.CommandText = "DELETE FROM COMPANY WHERE (COMPANYCODE = ?)"
         '
         'Label5
         '

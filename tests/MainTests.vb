@@ -187,13 +187,16 @@ Public Class MainTests
 End Class
 
 ''' <summary>
-''' The test assembly run as a program (mono Stocks.Tests.exe): opens the main window and closes it
-''' as a user would, and ends with 1 unless closing it ended the program.
+''' The test assembly run as a program (mono Stocks.Tests.exe): opens the main window and the company
+''' window from its menu, closes both as a user would, and ends with 1 unless closing the main window ended
+''' the program without an unhandled exception.
 ''' </summary>
 Module ClosingMainWindow
     Sub Main()
         Dim main As New frmStocksMain
         main.Show()
+        main.MENU1002.PerformClick()
+        Application.OpenForms.OfType(Of frmStocksCompany).Single().Close()
         main.Close()
         Environment.Exit(1)
     End Sub
