@@ -214,9 +214,9 @@ Public Class frmStocksMain
             Me.Cursor = Cursors.WaitCursor
             NEWFILE("STOCKS")
             NEWFILE("STOCKSITEMS")
+            SqlConnection1.Dispose()
             Dim MYF As New frmStocksUsers
             MYF.Show()
-            SqlConnection1.Dispose()
 
             Me.Cursor = Cursors.Default
         Else

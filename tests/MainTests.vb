@@ -115,7 +115,13 @@ Public Class MainTests
         Assert.StartsWith("ملف جديد: سيتم انشاء نسخه احتياطية", Assert.Single(shown))
         Assert.Single(Directory.GetFiles(Backups))
         Assert.Equal(0, Query("SELECT * FROM STOCKS").Rows.Count + Query("SELECT * FROM STOCKSITEMS").Rows.Count)
-        Assert.Single(Application.OpenForms.OfType(Of frmStocksUsers))
+        Dim users = Application.OpenForms.OfType(Of frmStocksUsers).Single()
+        users.AddButton.PerformClick()
+        users.TEXT2.Text = "boss"
+        users.TEXT3.Text = "9"
+        users.TEXT4.Text = "9"
+        users.SaveButton.PerformClick()
+        Assert.Equal("boss", Query("SELECT USR2 FROM USERS WHERE USR1 = 2").Rows(0)(0))
     End Sub
 
     <Fact>
