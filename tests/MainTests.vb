@@ -180,15 +180,9 @@ Public Class MainTests
 
     <Fact>
     Public Sub J15_ClosingTheMainWindowEndsTheProgram()
-        ' A start that cannot open the X display at once ends with 1 too, so it is tried again.
-        Dim exitCode = -1
-        For attempt = 1 To 3
-            Dim program = Process.Start(New ProcessStartInfo("mono", "Stocks.Tests.exe") With {.WorkingDirectory = ProgramFolder, .UseShellExecute = False})
-            Assert.True(program.WaitForExit(30000))
-            exitCode = program.ExitCode
-            If exitCode = 0 Then Exit For
-        Next
-        Assert.Equal(0, exitCode)
+        Dim program = Process.Start(New ProcessStartInfo("mono", "Stocks.Tests.exe") With {.WorkingDirectory = ProgramFolder, .UseShellExecute = False})
+        Assert.True(program.WaitForExit(30000))
+        Assert.Equal(0, program.ExitCode)
     End Sub
 End Class
 

@@ -18,24 +18,20 @@ Public MustInherit Class ProgramTest
     Protected Shared ReadOnly AttachedFile As String = StartProgram()
 
     Private Shared Function StartProgram() As String
-        ' A start that cannot open the X display at once is tried again.
-        For attempt = 1 To 3
-            Dim program = Process.Start(New ProcessStartInfo("mono", "Stocks.exe") With {.WorkingDirectory = ProgramFolder, .UseShellExecute = False})
-            Try
-                For i = 1 To 100
-                    Dim found = New SqlCommand("SELECT filename FROM master.dbo.sysdatabases WHERE name = 'STOCKSDB'", New SqlConnection(constring1.Replace("STOCKSDB", "master")))
-                    found.Connection.Open()
-                    Dim name = found.ExecuteScalar()
-                    found.Connection.Close()
-                    If name IsNot Nothing Then Return CStr(name)
-                    If program.HasExited Then Exit For
-                    Threading.Thread.Sleep(200)
-                Next
-            Finally
-                If Not program.HasExited Then program.Kill()
-            End Try
-        Next
-        Return Nothing
+        Dim program = Process.Start(New ProcessStartInfo("mono", "Stocks.exe") With {.WorkingDirectory = ProgramFolder, .UseShellExecute = False})
+        Try
+            For i = 1 To 100
+                Dim found = New SqlCommand("SELECT filename FROM master.dbo.sysdatabases WHERE name = 'STOCKSDB'", New SqlConnection(constring1.Replace("STOCKSDB", "master")))
+                found.Connection.Open()
+                Dim name = found.ExecuteScalar()
+                found.Connection.Close()
+                If name IsNot Nothing OrElse program.HasExited Then Return CStr(name)
+                Threading.Thread.Sleep(200)
+            Next
+            Return Nothing
+        Finally
+            If Not program.HasExited Then program.Kill()
+        End Try
     End Function
 
     Protected Sub New()
