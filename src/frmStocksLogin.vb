@@ -63,7 +63,7 @@ Partial Public Class frmStocksLogin
         SqlDataAdapter1.SelectCommand.Parameters.AddWithValue("@USR2", USERNAME)
         SqlDataAdapter1.SelectCommand.Parameters.AddWithValue("@USR3", PASSWORD)
         SqlDataAdapter1.Fill(ds, "USERS")
-        If ds.Tables("USERS").Rows.Count > 0 Then
+        If ds.Tables("USERS") IsNot Nothing AndAlso ds.Tables("USERS").Rows.Count > 0 Then
             M1 = ds.Tables("USERS").Rows(0).Item("USR5")
             M2 = ds.Tables("USERS").Rows(0).Item("USR6")
             M3 = ds.Tables("USERS").Rows(0).Item("USR7")

@@ -27,6 +27,15 @@ Public Class LoginTests
     Public Sub J2_WrongPasswordShowsTheMessageAndOpensNothing()
         Dim login = Show(Of frmStocksLogin)()
         login.TextBox1.Text = "admin"
+        ' The right pair, but the database cannot be reached.
+        login.TextBox2.Text = "1234"
+        Dim reachable = constring1
+        constring1 = Unreachable
+        Try
+            Assert.Single(Answering(DialogResult.OK, Sub() login.OkButton.PerformClick()))
+        Finally
+            constring1 = reachable
+        End Try
         login.TextBox2.Text = "wrong"
         Dim shown = Answering(DialogResult.OK, Sub() login.OkButton.PerformClick())
         Assert.Equal("كلمة السر: تأكد من ادخال كلمة السر أو اسم المستخدم بشكل صحيح", Assert.Single(shown))

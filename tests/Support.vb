@@ -16,6 +16,8 @@ Public MustInherit Class ProgramTest
     Protected Shared ReadOnly ProgramFolder As String = Path.GetDirectoryName(New Uri(GetType(ProgramTest).Assembly.CodeBase).LocalPath)
     Private Shared ReadOnly Shipped As String = Path.Combine(ProgramFolder, "Shipped", "STOCKSDB_Data.MDF")
     Protected Shared ReadOnly AttachedFile As String = StartProgram()
+    ''' <summary>A connection string to a database that the server does not have.</summary>
+    Protected Shared ReadOnly Unreachable As String = constring1.Replace("STOCKSDB", "NOSUCHDB") & ";Connect Timeout=1"
 
     Private Shared Function StartProgram() As String
         Dim program = Process.Start(New ProcessStartInfo("mono", "Stocks.exe") With {.WorkingDirectory = ProgramFolder, .UseShellExecute = False})
