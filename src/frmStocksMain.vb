@@ -11,6 +11,7 @@ Public Class frmStocksMain
     Private WithEvents BMB As BindingManagerBase
     Private HCal As New Globalization.HijriCalendar
     Public sName1 As String
+    Private BACKUPFAILED As Boolean
 
     ''' <summary>
     ''' This copies M1 and M2 onto the two top menus. MENU1036 clears them before calling here.
@@ -200,7 +201,8 @@ Public Class frmStocksMain
 
         MYCOMSQL.Parameters.Add("@PATHFILE", SqlDbType.NVarChar, 255).Value = Application.StartupPath + "\BACKUPAQSA\RALLANIA" + MYTIMENOW + ".dmp"
         MYCOMSQL.ExecuteNonQuery()
-
+        BACKUPFAILED = Err.Number <> 0
+        If BACKUPFAILED Then MessageBox.Show("لم يتم انشاء النسخة الاحتياطية" + vbCrLf + Err.Description, "نسخة احتياطية", MessageBoxButtons.OK, MessageBoxIcon.Stop, MessageBoxDefaultButton.Button2, MessageBoxOptions.RtlReading)
 
         MYCONSQL.Dispose()
 
@@ -211,6 +213,7 @@ Public Class frmStocksMain
         Dim result As Integer = MessageBox.Show("سيتم انشاء نسخه احتياطية من قاعدة البيانات الحالية" + vbCrLf + vbCrLf + "و مسح جميع بيانات الجداول الموجودة بالقاعده موافق؟", "ملف جديد", MessageBoxButtons.YesNo, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button2, MessageBoxOptions.RtlReading)
         If result = System.Windows.Forms.DialogResult.Yes Then
             MENU1006_Click(sender, e)
+            If BACKUPFAILED Then Exit Sub
             Me.Cursor = Cursors.WaitCursor
             NEWFILE("STOCKS")
             NEWFILE("STOCKSITEMS")

@@ -125,6 +125,22 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub J9_NewFileStopsWhenTheBackupFails()
+        Run("INSERT INTO STOCKSITEMS (SKITM1, SKITM5) VALUES (1, 'قلم')")
+        ' A file where the backup folder goes: neither the program nor the server can write there.
+        File.WriteAllText(Backups, "")
+        Try
+            Dim main = Show(Of frmStocksMain)()
+            Dim shown = Answering(DialogResult.Yes, Sub() main.MENU1007.PerformClick())
+            Assert.StartsWith("نسخة احتياطية: لم يتم انشاء النسخة الاحتياطية", shown(1))
+        Finally
+            File.Delete(Backups)
+        End Try
+        Assert.Equal(1, Query("SELECT * FROM STOCKSITEMS").Rows.Count)
+        Assert.Empty(Application.OpenForms.OfType(Of frmStocksUsers))
+    End Sub
+
+    <Fact>
     Public Sub J9_NewFileOnNoStopsWithoutBackupOrChange()
         Run("INSERT INTO STOCKSITEMS (SKITM1, SKITM5) VALUES (1, 'قلم')")
         Dim main = Show(Of frmStocksMain)()
