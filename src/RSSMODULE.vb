@@ -83,6 +83,13 @@ Public Module RSSMODULE
     End Sub
 
     ''' <summary>
+    ''' Tells the user that the record was not saved, and why.
+    ''' </summary>
+    Public Sub NOTSAVED(ByVal REASON As String)
+        MessageBox.Show("لم يتم حفظ السجل" + vbCrLf + REASON, "حفظ سجل", MessageBoxButtons.OK, MessageBoxIcon.Stop, MessageBoxDefaultButton.Button2, MessageBoxOptions.RtlReading)
+    End Sub
+
+    ''' <summary>
     ''' 0 shuts Windows down, 1 restarts it, 2 logs the user off.
     ''' </summary>
     Public Sub MYSHUTDOWN(ByVal N As Integer)

@@ -112,6 +112,7 @@ Public Class frmStocks1
         SqlConnection1.Open()
         SqlCommand1.ExecuteNonQuery()
         SqlConnection1.Close()
+        If Err.Number <> 0 Then NOTSAVED(Err.Description)
     End Sub
 
     Private Sub FirstButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstButton.Click

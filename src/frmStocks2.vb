@@ -101,18 +101,19 @@ Public Class frmStocks2
     End Sub
     Private Sub UPDATEBALANCEITEMS()
         On Error Resume Next
-        ' Writes the shown current balance into the item's master row. Both SAVERECORD and
-        ' UPDATERECORD end with this call, so the master holds the balance of the movement saved
-        ' last, whatever its position in the list.
+        ' Writes the item's balance after all its movements into its master row. Both SAVERECORD
+        ' and UPDATERECORD end with this call, so an edit of an older movement counts too.
         Dim MySQL As String = "UPDATE STOCKSITEMS SET SKITM7 = @QUANTITY WHERE STOCKSITEMS.SKITM5=@ITEM"
         Dim SqlCommand1 As New SqlCommand(MySQL, SqlConnection1)
-        SqlCommand1.Parameters.Add("@QUANTITY", SqlDbType.Float).Value = Val(TEXT9.Text)
+        Dim BALANCE As New SqlCommand("SELECT SUM(STK11) - SUM(STK12) FROM STOCKS WHERE STK7=@ITEM", SqlConnection1)
+        BALANCE.Parameters.Add("@ITEM", SqlDbType.NVarChar).Value = ComboBox3.Text
         SqlCommand1.Parameters.Add("@ITEM", SqlDbType.NVarChar).Value = ComboBox3.Text
 
         ' An earlier step under On Error Resume Next can leave the shared connection open. Opening
         ' an open SqlConnection throws, so it is closed first.
         If SqlConnection1.State = ConnectionState.Open Then SqlConnection1.Close()
         SqlConnection1.Open()
+        SqlCommand1.Parameters.Add("@QUANTITY", SqlDbType.Float).Value = BALANCE.ExecuteScalar
         SqlCommand1.ExecuteNonQuery()
         SqlConnection1.Close()
 
@@ -172,11 +173,11 @@ Public Class frmStocks2
         SqlDataAdapter9.SelectCommand.Parameters.Add("@ITEM", SqlDbType.NVarChar).Value = ComboBox3.Text
         MyDataSet9.Clear()
         SqlDataAdapter9.Fill(MyDataSet9, "STOCKS")
-        If MyDataSet9.Tables(0).Rows.Count > 0 Then
+        If MyDataSet9.Tables(0).Rows.Count > 0 AndAlso Not IsDBNull(MyDataSet9.Tables(0).Rows(0).Item(0)) Then
             ' The previous balance is all received minus all issued for this item over rows whose
             ' serial STK1 is lower than the shown one. The order of serials decides which
             ' movements count, not the movement date. An aggregate without GROUP BY returns one
-            ' row even when nothing matches.
+            ' row even when nothing matches, its sums NULL, and then the Else gives 0.
             TEXT6.Text = Val(MyDataSet9.Tables(0).Rows(0).Item(0)) - Val(MyDataSet9.Tables(0).Rows(0).Item(1))
             ' Covers the case where the subtraction leaves the box empty.
             If TEXT6.Text = "" Then TEXT6.Text = "0"
@@ -277,6 +278,7 @@ Public Class frmStocks2
         SqlConnection1.Open()
         SqlCommand1.ExecuteNonQuery()
         SqlConnection1.Close()
+        If Err.Number <> 0 Then NOTSAVED(Err.Description) : Exit Sub
         UPDATEBALANCEITEMS()
     End Sub
 
@@ -343,6 +345,7 @@ Public Class frmStocks2
         SqlConnection1.Open()
         SqlCommand1.ExecuteNonQuery()
         SqlConnection1.Close()
+        If Err.Number <> 0 Then NOTSAVED(Err.Description) : Exit Sub
         UPDATEBALANCEITEMS()
     End Sub
 

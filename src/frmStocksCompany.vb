@@ -127,6 +127,7 @@ Partial Public Class frmStocksCompany
         ' The upper bound is Length - 1, so a 2048-byte file gives indices 0 to 2047.
         Dim blob() As Byte = New Byte((FS.Length()) - 1) {}
         BR.Read(blob, 0, FS.Length)
+        FS.Close()
 
 
         With CMD
@@ -145,6 +146,7 @@ Partial Public Class frmStocksCompany
         SqlConnection1.Open()
         CMD.ExecuteNonQuery()
         SqlConnection1.Close()
+        If Err.Number <> 0 Then NOTSAVED(Err.Description)
     End Sub
 
 
@@ -202,6 +204,7 @@ Partial Public Class frmStocksCompany
         SqlConnection1.Open()
         CMD.ExecuteNonQuery()
         SqlConnection1.Close()
+        If Err.Number <> 0 Then NOTSAVED(Err.Description)
     End Sub
 
     Private Sub SaveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click
@@ -251,6 +254,7 @@ Partial Public Class frmStocksCompany
             Dim BR As New System.IO.BinaryReader(FS)
             Dim blob() As Byte = New Byte((FS.Length()) - 1) {}
             BR.Read(blob, 0, FS.Length)
+            FS.Close()
             With CMD
                 .CommandType = CommandType.Text
                 .Connection = SqlConnection1
@@ -263,6 +267,7 @@ Partial Public Class frmStocksCompany
         SqlConnection1.Open()
         CMD.ExecuteNonQuery()
         SqlConnection1.Close()
+        If Err.Number <> 0 Then NOTSAVED(Err.Description)
 
     End Sub
 End Class

@@ -124,6 +124,7 @@ Public Class frmStocksUsers
         SqlConnection1.Open()
         SqlCommand1.ExecuteNonQuery()
         SqlConnection1.Close()
+        If Err.Number <> 0 Then NOTSAVED(Err.Description)
     End Sub
     Private Sub SEARCHUSERS()
         On Error Resume Next
@@ -197,6 +198,7 @@ Public Class frmStocksUsers
         SqlConnection1.Open()
         SqlCommand2.ExecuteNonQuery()
         SqlConnection1.Close()
+        If Err.Number <> 0 Then NOTSAVED(Err.Description)
     End Sub
 
     Private Sub frmUsers_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
@@ -241,7 +243,7 @@ Public Class frmStocksUsers
         Static count As Integer
         count = BS.Count
         Call SEARCHUSERS()
-        If flag = True Then Exit Sub
+        If flag = True Then flag = False : Exit Sub
         If TEXT3.Text <> TEXT4.Text Then
             MessageBox.Show("من فضلك تأكد من صحة كلمة المرور", "حفظ سجل", MessageBoxButtons.OK, _
                                                MessageBoxIcon.Information, MessageBoxDefaultButton.Button2, MessageBoxOptions.RtlReading)
@@ -250,8 +252,8 @@ Public Class frmStocksUsers
             Call SAVERECORD()
             Call frmStocksUsers_Load(sender, e)
             Call RecordCount()
+            BS.Position = count + 1
         End If
-        BS.Position = count + 1
     End Sub
 
     Private Sub EditButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditButton.Click
@@ -266,9 +268,9 @@ Public Class frmStocksUsers
         Else
             Call UPDATERECORD()
             Call frmStocksUsers_Load(sender, e)
+            BS.Position = i
+            RecordCount()
         End If
-        BS.Position = i
-        RecordCount()
     End Sub
 
     Private Sub ButtonCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCancel.Click

@@ -38,6 +38,8 @@ Public Class CompanyTests
         Assert.Equal("الاقصى", row("CMP2"))
         Assert.Equal(File.ReadAllBytes(picked), row("CMP7"))
         Assert.Equal(6, window.PictureBox1.Image.Width)
+        Assert.StartsWith("حفظ سجل: لم يتم حفظ السجل", Assert.Single(Answering(DialogResult.OK, Sub() window.SaveButton.PerformClick())))
+        Assert.Equal(1, Query("SELECT * FROM COMPANY").Rows.Count)
     End Sub
 
     <Fact>
@@ -48,6 +50,8 @@ Public Class CompanyTests
         window.EditButton.PerformClick()
         Assert.Equal("القدس", Query("SELECT CMP3 FROM COMPANY WHERE CMP1 = 1").Rows(0)(0))
         Assert.Equal(8, window.PictureBox1.Image.Width)
+        SqlConnection1.ConnectionString = Unreachable
+        Assert.StartsWith("حفظ سجل: لم يتم حفظ السجل", Assert.Single(Answering(DialogResult.OK, Sub() window.EditButton.PerformClick())))
     End Sub
 
     <Fact>

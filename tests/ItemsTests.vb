@@ -22,6 +22,8 @@ Public Class ItemsTests
         window.ButtonCancel.PerformClick()
         Assert.Equal("قلم", window.TEXT2.Text)
         Assert.Single(Answering(DialogResult.Yes, Sub() window.DeleteButton.PerformClick()))
+        ' Save on the shown item stores nothing under its serial and says so.
+        Assert.StartsWith("حفظ سجل: لم يتم حفظ السجل", Assert.Single(Answering(DialogResult.OK, Sub() window.SaveButton.PerformClick())))
         Assert.Equal({"ورق"}, Query("SELECT SKITM5 FROM STOCKSITEMS").Rows.Cast(Of DataRow).Select(Function(row) row(0)))
     End Sub
 

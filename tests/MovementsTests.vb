@@ -53,6 +53,10 @@ Public Class MovementsTests
         window.ComboBox3.SelectedIndex = -1
         window.ComboBox3.SelectedItem = "مسطرة"
         Assert.Equal("20", window.TEXT6.Text)
+        ' The pen has no movements yet.
+        window.ComboBox3.SelectedItem = "قلم"
+        Assert.Equal("0", window.TEXT6.Text)
+        window.ComboBox3.SelectedItem = "مسطرة"
         window.ComboBox2.SelectedItem = "صرف"
         Assert.True(window.TEXT8.Enabled AndAlso Not window.TEXT7.Enabled)
         window.TEXT8.Text = "5"
@@ -62,6 +66,10 @@ Public Class MovementsTests
         Assert.Equal(15.0, Query("SELECT SKITM7 FROM STOCKSITEMS WHERE SKITM5 = 'مسطرة'").Rows(0)(0))
         Assert.Equal({"2 من 2", "15.00"}, {window.RecordLabel.Text, Format(Val(window.TEXT9.Text), "Fixed")})
         Assert.Contains("الرئيسي", window.ComboBox1.Items.Cast(Of String))
+        ' Save on the shown first movement stores nothing and leaves the item's balance.
+        window.FirstButton.PerformClick()
+        Assert.StartsWith("حفظ سجل: لم يتم حفظ السجل", Assert.Single(Answering(DialogResult.OK, Sub() window.SaveButton.PerformClick())))
+        Assert.Equal(15.0, Query("SELECT SKITM7 FROM STOCKSITEMS WHERE SKITM5 = 'مسطرة'").Rows(0)(0))
     End Sub
 
     <Fact>
@@ -114,6 +122,7 @@ Public Class MovementsTests
         window.TEXT7.Text = "20"
         window.EditButton.PerformClick()
         Assert.Equal("0/20 10/7 7/12", Balances())
+        Assert.Equal(22.0, Query("SELECT SKITM7 FROM STOCKSITEMS").Rows(0)(0))
         window.BalanceButton.PerformClick()
         Assert.Equal("0/20 20/17 17/22", Balances())
         Assert.Equal(22.0, Query("SELECT SKITM7 FROM STOCKSITEMS").Rows(0)(0))

@@ -50,6 +50,11 @@ Public Class UsersTests
         window.TEXT2.Text = "احمد"
         window.TEXT4.Text = "34"
         Assert.Equal("حفظ سجل: من فضلك تأكد من صحة كلمة المرور", Assert.Single(Answering(DialogResult.OK, Sub() window.SaveButton.PerformClick())))
+        Assert.Equal({"4", "احمد"}, {window.TEXT1.Text, window.TEXT2.Text})
+        ' Save on a shown user, with a new name, stores nothing under his serial and says so.
+        window.LastButton.PerformClick()
+        window.TEXT2.Text = "سعيد"
+        Assert.StartsWith("حفظ سجل: لم يتم حفظ السجل", Assert.Single(Answering(DialogResult.OK, Sub() window.SaveButton.PerformClick())))
         Assert.Equal(3, Query("SELECT * FROM USERS").Rows.Count)
     End Sub
 
@@ -57,16 +62,20 @@ Public Class UsersTests
     Public Sub J23_EditsAUserOnlyWithAConfirmedPassword()
         Dim window = Show(Of frmStocksUsers)()
         window.NextButton.PerformClick()
+        ' Save on the shown user is refused as a repeated name; Edit still goes on.
+        Assert.Single(Answering(DialogResult.OK, Sub() window.SaveButton.PerformClick()))
         window.TEXT3.Text = "99"
         Assert.Single(Answering(DialogResult.OK, Sub() window.EditButton.PerformClick()))
         Assert.Equal("11", Query("SELECT USR3 FROM USERS WHERE USR1 = 2").Rows(0)(0))
-        window.TEXT3.Text = "99"
+        Assert.Equal("99", window.TEXT3.Text)
         window.TEXT4.Text = "99"
         window.CheckBox7.Checked = True
         window.EditButton.PerformClick()
         Dim row = Query("SELECT * FROM USERS WHERE USR1 = 2").Rows(0)
         Assert.Equal({"99", "True"}, {row("USR3"), row("USR6").ToString})
         Assert.Equal("2 من 3", window.RecordLabel.Text)
+        SqlConnection1.ConnectionString = Unreachable
+        Assert.StartsWith("حفظ سجل: لم يتم حفظ السجل", Assert.Single(Answering(DialogResult.OK, Sub() window.EditButton.PerformClick())))
     End Sub
 
     <Fact>
