@@ -24,15 +24,15 @@ Partial Class frmStocksMain
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
         Me.MAIN2006 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.CMAIN1 = New System.Windows.Forms.ToolStripMenuItem
-        Me.CMENNU1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.CMENU1 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator16 = New System.Windows.Forms.ToolStripSeparator
-        Me.CMENNU2 = New System.Windows.Forms.ToolStripMenuItem
+        Me.CMENU2 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator19 = New System.Windows.Forms.ToolStripSeparator
-        Me.CMENNU5 = New System.Windows.Forms.ToolStripMenuItem
+        Me.CMENU5 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator20 = New System.Windows.Forms.ToolStripSeparator
-        Me.CMENNU6 = New System.Windows.Forms.ToolStripMenuItem
+        Me.CMENU6 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator21 = New System.Windows.Forms.ToolStripSeparator
-        Me.CMENNU7 = New System.Windows.Forms.ToolStripMenuItem
+        Me.CMENU7 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator22 = New System.Windows.Forms.ToolStripSeparator
         Me.ToolStripSeparator77 = New System.Windows.Forms.ToolStripSeparator
         Me.CMAIN2 = New System.Windows.Forms.ToolStripMenuItem
@@ -124,15 +124,15 @@ Partial Class frmStocksMain
         '
         Me.CMAIN1.BackColor = System.Drawing.Color.Transparent
         Me.CMAIN1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
-        Me.CMAIN1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CMENNU1, Me.ToolStripSeparator16, Me.CMENNU2, Me.ToolStripSeparator19, Me.CMENNU5, Me.ToolStripSeparator20, Me.CMENNU6, Me.ToolStripSeparator21, Me.CMENNU7, Me.ToolStripSeparator22})
+        Me.CMAIN1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CMENU1, Me.ToolStripSeparator16, Me.CMENU2, Me.ToolStripSeparator19, Me.CMENU5, Me.ToolStripSeparator20, Me.CMENU6, Me.ToolStripSeparator21, Me.CMENU7, Me.ToolStripSeparator22})
         resources.ApplyResources(Me.CMAIN1, "CMAIN1")
         Me.CMAIN1.Name = "CMAIN1"
         '
-        'CMENNU1
+        'CMENU1
         '
-        Me.CMENNU1.BackColor = System.Drawing.Color.Transparent
-        Me.CMENNU1.Name = "CMENNU1"
-        resources.ApplyResources(Me.CMENNU1, "CMENNU1")
+        Me.CMENU1.BackColor = System.Drawing.Color.Transparent
+        Me.CMENU1.Name = "CMENU1"
+        resources.ApplyResources(Me.CMENU1, "CMENU1")
         '
         'ToolStripSeparator16
         '
@@ -141,12 +141,12 @@ Partial Class frmStocksMain
         Me.ToolStripSeparator16.Name = "ToolStripSeparator16"
         resources.ApplyResources(Me.ToolStripSeparator16, "ToolStripSeparator16")
         '
-        'CMENNU2
+        'CMENU2
         '
-        Me.CMENNU2.BackColor = System.Drawing.Color.Transparent
-        Me.CMENNU2.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
-        Me.CMENNU2.Name = "CMENNU2"
-        resources.ApplyResources(Me.CMENNU2, "CMENNU2")
+        Me.CMENU2.BackColor = System.Drawing.Color.Transparent
+        Me.CMENU2.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.CMENU2.Name = "CMENU2"
+        resources.ApplyResources(Me.CMENU2, "CMENU2")
         '
         'ToolStripSeparator19
         '
@@ -155,12 +155,12 @@ Partial Class frmStocksMain
         Me.ToolStripSeparator19.ForeColor = System.Drawing.Color.Black
         Me.ToolStripSeparator19.Name = "ToolStripSeparator19"
         '
-        'CMENNU5
+        'CMENU5
         '
-        Me.CMENNU5.BackColor = System.Drawing.Color.Transparent
-        Me.CMENNU5.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
-        Me.CMENNU5.Name = "CMENNU5"
-        resources.ApplyResources(Me.CMENNU5, "CMENNU5")
+        Me.CMENU5.BackColor = System.Drawing.Color.Transparent
+        Me.CMENU5.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.CMENU5.Name = "CMENU5"
+        resources.ApplyResources(Me.CMENU5, "CMENU5")
         '
         'ToolStripSeparator20
         '
@@ -169,12 +169,12 @@ Partial Class frmStocksMain
         Me.ToolStripSeparator20.ForeColor = System.Drawing.Color.Black
         Me.ToolStripSeparator20.Name = "ToolStripSeparator20"
         '
-        'CMENNU6
+        'CMENU6
         '
-        Me.CMENNU6.BackColor = System.Drawing.Color.Transparent
-        Me.CMENNU6.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
-        Me.CMENNU6.Name = "CMENNU6"
-        resources.ApplyResources(Me.CMENNU6, "CMENNU6")
+        Me.CMENU6.BackColor = System.Drawing.Color.Transparent
+        Me.CMENU6.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.CMENU6.Name = "CMENU6"
+        resources.ApplyResources(Me.CMENU6, "CMENU6")
         '
         'ToolStripSeparator21
         '
@@ -183,12 +183,12 @@ Partial Class frmStocksMain
         Me.ToolStripSeparator21.ForeColor = System.Drawing.Color.Black
         Me.ToolStripSeparator21.Name = "ToolStripSeparator21"
         '
-        'CMENNU7
+        'CMENU7
         '
-        Me.CMENNU7.BackColor = System.Drawing.Color.Transparent
-        Me.CMENNU7.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
-        Me.CMENNU7.Name = "CMENNU7"
-        resources.ApplyResources(Me.CMENNU7, "CMENNU7")
+        Me.CMENU7.BackColor = System.Drawing.Color.Transparent
+        Me.CMENU7.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.CMENU7.Name = "CMENU7"
+        resources.ApplyResources(Me.CMENU7, "CMENU7")
         '
         'ToolStripSeparator22
         '
@@ -696,15 +696,15 @@ Partial Class frmStocksMain
     Friend WithEvents ToolStripSeparator47 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents MAIN2006 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents CMAIN1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CMENNU1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMENU1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents CMENNU2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMENU2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents CMENNU5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMENU5 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents CMENNU6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMENU6 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents CMENNU7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMENU7 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents CMAIN2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CMENU8 As System.Windows.Forms.ToolStripMenuItem

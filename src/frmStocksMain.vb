@@ -1,5 +1,3 @@
-Imports System.Data
-Imports System.Data.Sql
 Imports System.Data.SqlClient
 
 ''' <summary>
@@ -7,10 +5,7 @@ Imports System.Data.SqlClient
 ''' language.
 ''' </summary>
 Public Class frmStocksMain
-    Private WithEvents BS As New BindingSource
     Private WithEvents BMB As BindingManagerBase
-    Private HCal As New Globalization.HijriCalendar
-    Public sName1 As String
     Private BACKUPFAILED As Boolean
 
     ''' <summary>
@@ -73,19 +68,15 @@ Public Class frmStocksMain
 
         End If
 
-        With InputLanguage.CurrentInputLanguage
+        If STRLANGUAGE = "ARABIC" Then
+            ' Index 1 is taken as Arabic and 0 as English. If only one layout is installed,
+            ' index 1 is out of range and the error is ignored.
+            InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(1)
 
-            If STRLANGUAGE = "ARABIC" Then
-                ' Index 1 is taken as Arabic and 0 as English. If only one layout is installed,
-                ' index 1 is out of range and the error is ignored.
-                .CurrentInputLanguage = .InstalledInputLanguages(1)
+        ElseIf STRLANGUAGE = "ENGLISH" Then
+            InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(0)
 
-            ElseIf STRLANGUAGE = "ENGLISH" Then
-                .CurrentInputLanguage = .InstalledInputLanguages(0)
-
-            End If
-
-        End With
+        End If
 
         MENU1037.Enabled = False
 
@@ -103,7 +94,7 @@ Public Class frmStocksMain
         ' past the limit. The limit uses the length of the label's ToString(), which includes the
         ' type name as well as the text. For example, a length of 100 makes the label jump back to
         ' -800 when it reaches 900.
-        If NEWEVENTS.Left = Val(NEWEVENTS.ToString.Length) + 800 Then
+        If NEWEVENTS.Left = NEWEVENTS.ToString.Length + 800 Then
             NEWEVENTS.Left = -800
         End If
 
@@ -235,12 +226,12 @@ Public Class frmStocksMain
 
     Private Sub TBUTTON3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBUTTON3.Click
         On Error Resume Next
-        InputLanguage.CurrentInputLanguage() = InputLanguage.InstalledInputLanguages(1)
+        InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(1)
     End Sub
 
     Private Sub TBUTTON4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBUTTON4.Click
         On Error Resume Next
-        InputLanguage.CurrentInputLanguage() = InputLanguage.InstalledInputLanguages(0)
+        InputLanguage.CurrentInputLanguage = InputLanguage.InstalledInputLanguages(0)
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
@@ -271,7 +262,6 @@ Public Class frmStocksMain
             TSL3.Text = Hour
         End If
 
-        Dim MYHC As New Globalization.HijriCalendar
         Dim mycurdate As Date = Date.Now
         ' This resets the UI thread culture on every tick. All later Format calls on this thread
         ' follow ar-EG, including the backup file name.
@@ -279,8 +269,7 @@ Public Class frmStocksMain
         Dim cultara As Globalization.CultureInfo = New Globalization.CultureInfo("ar-SA")
         TSL4.Text = Format(Now, "hh:mm:ss tt")
         TSL5.Text = Format(Now, "dd--MMMM--yyyy")
-        ' Formatting with ar-SA yields the date in that culture's Hijri-based calendar. MYHC and
-        ' HCal take no part in it.
+        ' Formatting with ar-SA yields the date in that culture's Hijri-based calendar.
         TSL6.Text = mycurdate.ToString("dd--MMMMM--yyyy", cultara)
 
         NotifyIcon1.Text = "مراقبة المخازن"
@@ -386,7 +375,7 @@ Public Class frmStocksMain
 
     End Sub
 
-    Private Sub CMENNU1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMENNU1.Click
+    Private Sub CMENU1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMENU1.Click
 
         On Error Resume Next
 
@@ -394,7 +383,7 @@ Public Class frmStocksMain
 
     End Sub
 
-    Private Sub CMENNU2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMENNU2.Click
+    Private Sub CMENU2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMENU2.Click
 
         On Error Resume Next
 
@@ -402,7 +391,7 @@ Public Class frmStocksMain
 
     End Sub
 
-    Private Sub CMENNU5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMENNU5.Click
+    Private Sub CMENU5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMENU5.Click
 
         On Error Resume Next
 
@@ -410,7 +399,7 @@ Public Class frmStocksMain
 
     End Sub
 
-    Private Sub CMENNU6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMENNU6.Click
+    Private Sub CMENU6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMENU6.Click
 
         On Error Resume Next
 
@@ -418,7 +407,7 @@ Public Class frmStocksMain
 
     End Sub
 
-    Private Sub CMENNU7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMENNU7.Click
+    Private Sub CMENU7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMENU7.Click
 
         On Error Resume Next
 

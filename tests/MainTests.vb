@@ -90,7 +90,7 @@ Public Class MainTests
         main.MENU1006.PerformClick()
         Assert.Equal("الاقصى", BackedUpCompanies().Rows(0)(0))
         Directory.Delete(Backups, True)
-        main.CMENNU6.PerformClick()
+        main.CMENU6.PerformClick()
         Assert.Single(Directory.GetFiles(Backups))
     End Sub
 
@@ -144,7 +144,7 @@ Public Class MainTests
     Public Sub J9_NewFileOnNoStopsWithoutBackupOrChange()
         Run("INSERT INTO STOCKSITEMS (SKITM1, SKITM5) VALUES (1, 'قلم')")
         Dim main = Show(Of frmStocksMain)()
-        Dim shown = Answering(DialogResult.No, Sub() main.CMENNU7.PerformClick())
+        Dim shown = Answering(DialogResult.No, Sub() main.CMENU7.PerformClick())
         Assert.Equal("ملف جديد: تم ايقاف العملية ", shown(1))
         Assert.False(Directory.Exists(Backups) AndAlso Directory.GetFiles(Backups).Length > 0)
         Assert.Equal(1, Query("SELECT * FROM STOCKSITEMS").Rows.Count)
@@ -187,7 +187,7 @@ Public Class MainTests
     <Fact>
     Public Sub J14_MenusAndTheirTwinsOpenTheWindows()
         Dim main = Show(Of frmStocksMain)()
-        For Each item In {main.MENU1002, main.MENU1005, main.MENU1008, main.MENU1009, main.MENU1010, main.CMENNU2, main.CMENNU5, main.CMENU8, main.CMENU9, main.CMENU10}
+        For Each item In {main.MENU1002, main.MENU1005, main.MENU1008, main.MENU1009, main.MENU1010, main.CMENU2, main.CMENU5, main.CMENU8, main.CMENU9, main.CMENU10}
             item.PerformClick()
         Next
         Dim titles = {"بيانات المنشأة", "صلاحيات المستخدمين", "الاصناف", "حركة المخازن", "ارصدة الاصناف"}
