@@ -39,7 +39,7 @@ Partial Public Class frmStocksLogin
     End Sub
 
 #End Region
-    Private Sub frmLOGIN_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+    Private Sub frmStocksLogin_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         On Error Resume Next
         SqlConnection1.Dispose()
 
@@ -82,7 +82,6 @@ Partial Public Class frmStocksLogin
             Call Me.Hide()
             Dim newfrmStocksMain As New frmStocksMain
             newfrmStocksMain.Show()
-            SqlConnection1.Dispose()
             Return
         End If
         MessageBox.Show("تأكد من ادخال كلمة السر أو اسم المستخدم بشكل صحيح", "كلمة السر", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2, MessageBoxOptions.RtlReading)
