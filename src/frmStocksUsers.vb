@@ -25,16 +25,16 @@ Public Class frmStocksUsers
 
     Private Sub RecordCount()
         On Error Resume Next
-        Dim displaybutton As Boolean = False
+        Dim backwardbutton As Boolean = False
         Dim forwardbutton As Boolean = False
-        Dim currentposition As Integer = BS.Count
-        Dim recordsnumber As Integer
-        recordsnumber = BS.Position + 1
-        Me.RecordLabel.Text = recordsnumber.ToString + " من " + currentposition.ToString
-        If BS.Position > 0 Then displaybutton = True
+        Dim recordstotal As Integer = BS.Count
+        Dim recordnumber As Integer
+        recordnumber = BS.Position + 1
+        Me.RecordLabel.Text = recordnumber.ToString + " من " + recordstotal.ToString
+        If BS.Position > 0 Then backwardbutton = True
         If BS.Position < ds.Tables("USERS").Rows.Count - 1 Then forwardbutton = True
-        Me.FirstButton.Enabled = displaybutton
-        Me.PreviousButton.Enabled = displaybutton
+        Me.FirstButton.Enabled = backwardbutton
+        Me.PreviousButton.Enabled = backwardbutton
         Me.NextButton.Enabled = forwardbutton
         Me.LastButton.Enabled = forwardbutton
 
@@ -92,7 +92,7 @@ Public Class frmStocksUsers
             .CommandText = cmdstring
             Num = .ExecuteScalar
         End With
-        TEXT1.Text = Val(Num) + 1
+        TEXT1.Text = Num + 1
         SqlConnection1.Close()
     End Sub
     Private Sub SAVERECORD()
@@ -201,7 +201,7 @@ Public Class frmStocksUsers
         If Err.Number <> 0 Then NOTSAVED(Err.Description)
     End Sub
 
-    Private Sub frmUsers_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmStocksUsers_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         On Error Resume Next
         SqlConnection1.Dispose()
     End Sub
