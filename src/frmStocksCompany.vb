@@ -1,10 +1,7 @@
-Imports System.Data.OleDb
 Imports System.Data.SqlClient
 
 
 Partial Public Class frmStocksCompany
-    Dim Memo As New System.IO.MemoryStream
-
     Private WithEvents BS As New System.Windows.Forms.BindingSource
 
     Public Sub New()
@@ -55,9 +52,7 @@ Partial Public Class frmStocksCompany
         CMD.Parameters.Add("@CMP1", SqlDbType.NVarChar).Value = TEXT1.Text
         ARRPhotoData = CMD.ExecuteScalar
         If ARRPhotoData.Length > 0 Then
-            ' The stream wraps the array itself, and the Write copies the bytes onto themselves.
             Dim ms1 As New System.IO.MemoryStream(ARRPhotoData, True)
-            ms1.Write(ARRPhotoData, 0, ARRPhotoData.Length)
             Me.PictureBox1.Image = New Bitmap(ms1)
             ms1.Close()
         Else
@@ -109,7 +104,7 @@ Partial Public Class frmStocksCompany
             .CommandText = SQLQ
             RECN = .ExecuteScalar
         End With
-        TEXT1.Text = Val(RECN) + 1
+        TEXT1.Text = RECN + 1
         SqlConnection1.Close()
     End Sub
 
@@ -187,17 +182,13 @@ Partial Public Class frmStocksCompany
         With CMD
             .CommandType = CommandType.Text
             .Connection = SqlConnection1
-            With CMD
-                .CommandType = CommandType.Text
-                .Connection = SqlConnection1
-                .Parameters.Add("@CMP1", SqlDbType.NVarChar).Value = TEXT1.Text.Trim
-                .Parameters.Add("@CMP2", SqlDbType.NVarChar).Value = TEXT2.Text.Trim
-                .Parameters.Add("@CMP3", SqlDbType.NVarChar).Value = TEXT3.Text.Trim
-                .Parameters.Add("@CMP4", SqlDbType.NVarChar).Value = TEXT4.Text.Trim
-                .Parameters.Add("@CMP5", SqlDbType.NVarChar).Value = TEXT5.Text.Trim
-                .Parameters.Add("@CMP6", SqlDbType.NVarChar).Value = TEXT6.Text.Trim
-                .CommandText = SQLQ
-            End With
+            .Parameters.Add("@CMP1", SqlDbType.NVarChar).Value = TEXT1.Text.Trim
+            .Parameters.Add("@CMP2", SqlDbType.NVarChar).Value = TEXT2.Text.Trim
+            .Parameters.Add("@CMP3", SqlDbType.NVarChar).Value = TEXT3.Text.Trim
+            .Parameters.Add("@CMP4", SqlDbType.NVarChar).Value = TEXT4.Text.Trim
+            .Parameters.Add("@CMP5", SqlDbType.NVarChar).Value = TEXT5.Text.Trim
+            .Parameters.Add("@CMP6", SqlDbType.NVarChar).Value = TEXT6.Text.Trim
+            .CommandText = SQLQ
         End With
 
         If SqlConnection1.State = ConnectionState.Open Then SqlConnection1.Close()
@@ -255,13 +246,9 @@ Partial Public Class frmStocksCompany
             Dim blob() As Byte = New Byte((FS.Length()) - 1) {}
             BR.Read(blob, 0, FS.Length)
             FS.Close()
-            With CMD
-                .CommandType = CommandType.Text
-                .Connection = SqlConnection1
-                .Parameters.Add("@CMP1", SqlDbType.NVarChar).Value = TEXT1.Text.Trim
-                .Parameters.Add("@CMP7", SqlDbType.Image).Value = blob
-                .CommandText = SQLQ
-            End With
+            .Parameters.Add("@CMP1", SqlDbType.NVarChar).Value = TEXT1.Text.Trim
+            .Parameters.Add("@CMP7", SqlDbType.Image).Value = blob
+            .CommandText = SQLQ
         End With
         If SqlConnection1.State = ConnectionState.Open Then SqlConnection1.Close()
         SqlConnection1.Open()
