@@ -6,7 +6,7 @@ Imports System.Data.SqlClient
 ''' </summary>
 Public Class frmStocks1
     Private WithEvents BS As New BindingSource
-    Dim I As Integer '// ON EDIT
+    Dim EDITPOSITION As Integer '// ON EDIT
 
     Private Sub frmStocks1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error Resume Next
@@ -70,7 +70,7 @@ Public Class frmStocks1
         SqlConnection1.Open()
         ' On an empty table the scalar is NULL, the conversion is skipped and the first serial is 1.
         Num = sqlcom.ExecuteScalar
-        TEXT1.Text = Val(Num) + 1
+        TEXT1.Text = Num + 1
         SqlConnection1.Close()
     End Sub
 
@@ -155,10 +155,10 @@ Public Class frmStocks1
 
     Private Sub EditButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditButton.Click
         On Error Resume Next
-        I = BS.Position
+        EDITPOSITION = BS.Position
         SAVERECORD(False)
         frmStocks1_Load(sender, e)
-        BS.Position = I
+        BS.Position = EDITPOSITION
         RecordCount()
     End Sub
 

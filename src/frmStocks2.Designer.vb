@@ -16,7 +16,7 @@ Partial Class frmStocks2
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmStocks2))
         Me.lblCATEGORYNAME = New System.Windows.Forms.Label
         Me.lblCODE = New System.Windows.Forms.Label
-        Me.lblEXPORTQUNATITY = New System.Windows.Forms.Label
+        Me.lblEXPORTQUANTITY = New System.Windows.Forms.Label
         Me.lblIMPORTQUANTITY = New System.Windows.Forms.Label
         Me.TEXT1 = New System.Windows.Forms.TextBox
         Me.TEXT8 = New System.Windows.Forms.TextBox
@@ -87,16 +87,16 @@ Partial Class frmStocks2
         Me.lblCODE.TabIndex = 4
         Me.lblCODE.Text = "مسلسل"
         '
-        'lblEXPORTQUNATITY
+        'lblEXPORTQUANTITY
         '
-        Me.lblEXPORTQUNATITY.AutoSize = True
-        Me.lblEXPORTQUNATITY.BackColor = System.Drawing.Color.Transparent
-        Me.lblEXPORTQUNATITY.ForeColor = System.Drawing.Color.White
-        Me.lblEXPORTQUNATITY.Location = New System.Drawing.Point(321, 63)
-        Me.lblEXPORTQUNATITY.Name = "lblEXPORTQUNATITY"
-        Me.lblEXPORTQUNATITY.Size = New System.Drawing.Size(65, 19)
-        Me.lblEXPORTQUNATITY.TabIndex = 5
-        Me.lblEXPORTQUNATITY.Text = "كمية صادر"
+        Me.lblEXPORTQUANTITY.AutoSize = True
+        Me.lblEXPORTQUANTITY.BackColor = System.Drawing.Color.Transparent
+        Me.lblEXPORTQUANTITY.ForeColor = System.Drawing.Color.White
+        Me.lblEXPORTQUANTITY.Location = New System.Drawing.Point(321, 63)
+        Me.lblEXPORTQUANTITY.Name = "lblEXPORTQUANTITY"
+        Me.lblEXPORTQUANTITY.Size = New System.Drawing.Size(65, 19)
+        Me.lblEXPORTQUANTITY.TabIndex = 5
+        Me.lblEXPORTQUANTITY.Text = "كمية صادر"
         '
         'lblIMPORTQUANTITY
         '
@@ -680,7 +680,7 @@ Partial Class frmStocks2
         Me.Controls.Add(Me.ComboBox2)
         Me.Controls.Add(Me.lblCATEGORYNAME)
         Me.Controls.Add(Me.lblCODE)
-        Me.Controls.Add(Me.lblEXPORTQUNATITY)
+        Me.Controls.Add(Me.lblEXPORTQUANTITY)
         Me.Controls.Add(Me.lblIMPORTQUANTITY)
         Me.Controls.Add(Me.lblINVOICENUMBER)
         Me.Controls.Add(Me.lblOFFICERNAME)
@@ -704,7 +704,7 @@ Partial Class frmStocks2
 #End Region
     Friend WithEvents lblCATEGORYNAME As System.Windows.Forms.Label
     Friend WithEvents lblCODE As System.Windows.Forms.Label
-    Friend WithEvents lblEXPORTQUNATITY As System.Windows.Forms.Label
+    Friend WithEvents lblEXPORTQUANTITY As System.Windows.Forms.Label
     Friend WithEvents lblIMPORTQUANTITY As System.Windows.Forms.Label
     Friend WithEvents lblINVOICENUMBER As System.Windows.Forms.Label
     Friend WithEvents lblOFFICERNAME As System.Windows.Forms.Label

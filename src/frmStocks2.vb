@@ -1,11 +1,10 @@
-Imports Stocks.RSSMODULE
 Imports System.Data.SqlClient
 Public Class frmStocks2
 
     Private WithEvents BS As New BindingSource
     Dim ICOUNT As Integer '// ON ADD
-    Dim I As Integer '// ON EDIT
-    Dim GG As Integer '// ON ADD AND EDIT
+    Dim EDITPOSITION As Integer '// ON EDIT
+    Dim CHECKPOSITION As Integer '// ON REVIEW
 
     Public Sub New()
         MyBase.New()
@@ -122,7 +121,7 @@ Public Class frmStocks2
     ''' A new item needs its details and previous balance first. The movement-type handler then runs
     ''' again to re-enable the right quantity box.
     ''' </summary>
-    Private Sub ComboBox1_SelectedIndexChanged1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox3.SelectedIndexChanged
+    Private Sub ComboBox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox3.SelectedIndexChanged
         On Error Resume Next
         SEARCHDATAITEMS()
         SEARCHBALANCEITEMS()
@@ -236,7 +235,7 @@ Public Class frmStocks2
 
         ' On an empty table the scalar is NULL and the Integer conversion fails. On Error Resume
         ' Next skips it and leaves 0, so the first serial is 1.
-        TEXT1.Text = Val(MyTableNumber) + 1
+        TEXT1.Text = MyTableNumber + 1
         SqlConnection1.Close()
 
     End Sub
@@ -269,7 +268,7 @@ Public Class frmStocks2
             .Parameters.Add("@STK15", SqlDbType.NVarChar).Value = TEXT11.Text.Trim
             ' A new row records the signed-in user. UPDATERECORD writes back the name shown in
             ' TEXT12 instead, so edits keep the original user.
-            .Parameters.Add("@STK16", SqlDbType.NVarChar).Value = RSSmodule.USERNAME
+            .Parameters.Add("@STK16", SqlDbType.NVarChar).Value = USERNAME
             .Parameters.Add("@STK17", SqlDbType.NVarChar).Value = TEXT13.Text.Trim
             .Parameters.Add("@STK18", SqlDbType.NVarChar).Value = TEXT14.Text.Trim
             .CommandText = MySQL
@@ -316,8 +315,6 @@ Public Class frmStocks2
                       "STK12 = @STK12, STK13 = @STK13, STK14 = @STK14, STK15 = @STK15, STK16 = @STK16, STK17 = @STK17, " & _
                       "STK18 = @STK18 WHERE STK1 = @STK1"
         Dim SqlCommand1 As New SqlCommand
-        SqlCommand1.CommandType = CommandType.Text
-        SqlCommand1.Connection = SqlConnection1
         With SqlCommand1
             .CommandType = CommandType.Text
             .Connection = SqlConnection1
@@ -389,10 +386,10 @@ Public Class frmStocks2
     Private Sub EditButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditButton.Click
         On Error Resume Next
         ' The reload resets the position, so it is saved here and restored afterwards.
-        I = BS.Position
+        EDITPOSITION = BS.Position
         UPDATERECORD()
         frmStocks2_Load(sender, e)
-        BS.Position = I
+        BS.Position = EDITPOSITION
         RecordCount()
     End Sub
     Private Sub ButtonCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCancel.Click
@@ -406,13 +403,13 @@ Public Class frmStocks2
     End Sub
     Private Sub CheckButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckButton.Click
         On Error Resume Next
-        GG = BS.Position
-        TEXT13.Text = RSSmodule.USERNAME
+        CHECKPOSITION = BS.Position
+        TEXT13.Text = USERNAME
         TEXT14.Text = Format(Now.Date, "dd-MM-yyyy")
         UPDATERECORD()
         frmStocks2_Load(sender, e)
         LastButton_Click(sender, e)
-        BS.Position = GG
+        BS.Position = CHECKPOSITION
         RecordCount()
     End Sub
     Private Sub BalanceButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BalanceButton.Click
